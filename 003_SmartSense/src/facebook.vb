@@ -1,0 +1,46 @@
+Public Class facebook
+
+    Private Sub IButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IButton1.Click
+        Me.WindowState = FormWindowState.Minimized
+    End Sub
+
+    Private Sub IButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IButton2.Click
+        Me.Close()
+    End Sub
+
+    Private Sub IButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IButton7.Click
+        ' The search text replaces %s exactly as typed.
+        WebBrowser1.Navigate("http://www.facebook.com/search/?src=os&q=%s".Replace("%s", RichTextBox1.Text))
+    End Sub
+
+    Private Sub WebBrowser1_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
+
+    End Sub
+
+    Private Sub WebBrowser1_Navigating(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs) Handles WebBrowser1.Navigating
+        ' Errors are ignored. Cancel is set before the hand-off, so a failing BROWSER.Navigate
+        ' still keeps the page from loading here.
+        On Error Resume Next
+        If e.Url.ToString.Contains("www.facebook.com") Then
+        Else
+            e.Cancel = True
+            BROWSER.Navigate(e.Url.ToString)
+        End If
+    End Sub
+
+    Private Sub IButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IButton5.Click
+        WebBrowser1.GoBack()
+    End Sub
+
+    Private Sub IButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IButton6.Click
+        WebBrowser1.GoForward()
+    End Sub
+
+    Private Sub IButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IButton3.Click
+        WebBrowser1.Refresh()
+    End Sub
+
+    Private Sub IButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IButton4.Click
+        WebBrowser1.Navigate("http://www.facebook.com")
+    End Sub
+End Class
