@@ -239,6 +239,29 @@ namespace COMINKANALYSISLib {
         void SetAsHighestPriorityInkAnalysisRecognizer();
     }
     
+    /// <summary>
+    /// What IInkAnalysisRecognizer.GetCapabilities hands back, as an int. No value of it is read
+    /// here, so it names none.
+    /// </summary>
+    public enum InkAnalysisRecognizerCapabilities {
+    }
+    
+    /// <summary>
+    /// Implemented by the caller of FindNodesWithCallBack: the server asks it about each node in
+    /// turn. The server's IID is not known here: this Guid is a new one.
+    /// </summary>
+    [System.Runtime.InteropServices.GuidAttribute("E8078400-17DB-46CF-A9F6-10F42BB0988C")]
+    [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIUnknown)]
+    [System.Runtime.InteropServices.ComImportAttribute()]
+    public interface IMatchesCriteriaCallBack {
+        
+        /// <summary>
+        /// pbResult tells the server whether pContextNode matches.
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        void EvaluateContextNode([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] IContextNode pContextNode, out bool pbResult);
+    }
+    
     [System.Runtime.InteropServices.GuidAttribute("7C3B2C8F-1ADD-309A-9201-22C6E0DDA633")]
     [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIUnknown)]
     [System.Runtime.InteropServices.ComImportAttribute()]

@@ -92,6 +92,32 @@ namespace COMINKANALYSISLib {
     }
     
     /// <summary>
+    /// The coclass interface of AnalysisRegionClass: "new AnalysisRegion()" creates one, and every
+    /// member that takes or hands back a region uses this type.
+    /// </summary>
+    [System.Runtime.InteropServices.ComImportAttribute()]
+    [System.Runtime.InteropServices.GuidAttribute("F76EBC66-ABEF-3248-AE9B-F20D4B9149FE")]
+    [System.Runtime.InteropServices.CoClassAttribute(typeof(AnalysisRegionClass))]
+    public interface AnalysisRegion : IAnalysisRegion {
+    }
+    
+    /// <summary>
+    /// The rectangle the region methods take by ref: four ints in this order, laid out as the
+    /// native RECT.
+    /// </summary>
+    [System.Runtime.InteropServices.StructLayoutAttribute(System.Runtime.InteropServices.LayoutKind.Sequential, Pack=4)]
+    public struct tagRECT {
+        
+        public int left;
+        
+        public int top;
+        
+        public int right;
+        
+        public int bottom;
+    }
+    
+    /// <summary>
     /// These codes are read from IAnalysisWarning.GetWarningCode. Aborted is 0, so a zeroed or
     /// default code reads as Aborted rather than as "no warning".
     /// </summary>

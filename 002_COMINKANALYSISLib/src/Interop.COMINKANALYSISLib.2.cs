@@ -92,4 +92,45 @@ namespace COMINKANALYSISLib {
     
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _IAnalysisProxyEvents_PopulateContextNodeEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] InkAnalyzer pInkAnalyzer, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] IContextNode pContextNodeToPopulate, [System.Runtime.InteropServices.InAttribute()] bool bPopulateSubTree);
+    
+    [System.Runtime.InteropServices.ComVisibleAttribute(false)]
+    public delegate void _IAnalysisProxyEvents_ContextNodeCreatedEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] InkAnalyzer pInkAnalyzer, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] IContextNode pContextNodeCreated);
+    
+    [System.Runtime.InteropServices.ComVisibleAttribute(false)]
+    public delegate void _IAnalysisProxyEvents_ContextNodeDeletingEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] InkAnalyzer pInkAnalyzer, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] IContextNode pContextNodeToBeDeleted);
+    
+    [System.Runtime.InteropServices.ComVisibleAttribute(false)]
+    public delegate void _IAnalysisProxyEvents_ContextNodeReparentingEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] InkAnalyzer pInkAnalyzer, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] IContextNode pNewParentContextNode, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] IContextNode pContextNodeToBeReparented);
+    
+    [System.Runtime.InteropServices.ComVisibleAttribute(false)]
+    public delegate void _IAnalysisProxyEvents_ContextNodeMovingToPositionEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] InkAnalyzer pInkAnalyzer, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] IContextNode pSubnodeToMove, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] IContextNode pParentContextNode, [System.Runtime.InteropServices.InAttribute()] uint ulNewIndex);
+    
+    [System.Runtime.InteropServices.ComVisibleAttribute(false)]
+    public delegate void _IAnalysisProxyEvents_StrokesReparentedEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] InkAnalyzer pInkAnalyzer, [System.Runtime.InteropServices.InAttribute()] uint ulStrokeIdsCount, [System.Runtime.InteropServices.InAttribute()] ref int plStrokeIds, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] IContextNode pSourceContextNode, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] IContextNode pDestinationContextNode);
+    
+    [System.Runtime.InteropServices.ComVisibleAttribute(false)]
+    public delegate void _IAnalysisProxyEvents_ContextNodeLinkAddingEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] InkAnalyzer pInkAnalyzer, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] IContextLink pContextLinkToBeAdded);
+    
+    [System.Runtime.InteropServices.ComVisibleAttribute(false)]
+    public delegate void _IAnalysisProxyEvents_ContextNodeLinkDeletingEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] InkAnalyzer pInkAnalyzer, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] IContextLink pContextLinkToBeDeleted);
+    
+    /// <summary>
+    /// The .NET events of _IAnalysisProxyEvents, one per callback. Adding a handler goes to
+    /// _IAnalysisProxyEvents_EventProvider, which advises a sink on the server's connection point.
+    /// </summary>
+    [System.Runtime.InteropServices.ComEventInterfaceAttribute(typeof(_IAnalysisProxyEvents), typeof(_IAnalysisProxyEvents_EventProvider))]
+    [System.Runtime.InteropServices.ComVisibleAttribute(false)]
+    public interface _IAnalysisProxyEvents_Event {
+        event _IAnalysisProxyEvents_InkAnalyzerStateChangingEventHandler InkAnalyzerStateChanging;
+        event _IAnalysisProxyEvents_ContextNodePropertiesUpdatedEventHandler ContextNodePropertiesUpdated;
+        event _IAnalysisProxyEvents_PopulateContextNodeEventHandler PopulateContextNode;
+        event _IAnalysisProxyEvents_ContextNodeCreatedEventHandler ContextNodeCreated;
+        event _IAnalysisProxyEvents_ContextNodeDeletingEventHandler ContextNodeDeleting;
+        event _IAnalysisProxyEvents_ContextNodeReparentingEventHandler ContextNodeReparenting;
+        event _IAnalysisProxyEvents_ContextNodeMovingToPositionEventHandler ContextNodeMovingToPosition;
+        event _IAnalysisProxyEvents_StrokesReparentedEventHandler StrokesReparented;
+        event _IAnalysisProxyEvents_NewStrokesLoadedEventHandler NewStrokesLoaded;
+        event _IAnalysisProxyEvents_ContextNodeLinkAddingEventHandler ContextNodeLinkAdding;
+        event _IAnalysisProxyEvents_ContextNodeLinkDeletingEventHandler ContextNodeLinkDeleting;
+    }
 }

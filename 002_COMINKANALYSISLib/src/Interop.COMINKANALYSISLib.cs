@@ -157,6 +157,160 @@ namespace COMINKANALYSISLib
         public virtual extern void Search([In, MarshalAs(UnmanagedType.BStr)] string bstrPhraseToMatch, [In, NET::Out] ref uint pulSearchResultCount, [NET::Out] IntPtr ppulStrokeCountPerResult, [In, NET::Out] ref uint pulStrokeIdsCount, [NET::Out] IntPtr ppulStrokeIds);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
         public virtual extern void SearchWithLanguageId([In, MarshalAs(UnmanagedType.BStr)] string bstrPhraseToMatch, [In] int lSearchStringLanguageId, [In, NET::Out] ref uint pulSearchResultCount, [NET::Out] IntPtr ppulStrokeCountPerResult, [In, NET::Out] ref uint pulStrokeIdsCount, [NET::Out] IntPtr ppulStrokeIds);
+        /// <summary>
+        /// The events of both source interfaces. The runtime wires each add and remove to the
+        /// provider that the event interface's ComEventInterface names.
+        /// </summary>
+        public virtual extern event _IAnalysisEvents_ResultsUpdatedEventHandler ResultsUpdated;
+        public virtual extern event _IAnalysisEvents_IntermediateResultsUpdatedEventHandler IntermediateResultsUpdated;
+        public virtual extern event _IAnalysisEvents_ActivityEventHandler Activity;
+        public virtual extern event _IAnalysisEvents_UpdateStrokesCacheEventHandler UpdateStrokesCache;
+        public virtual extern event _IAnalysisEvents_ReadyToReconcileEventHandler ReadyToReconcile;
+        public virtual extern event _IAnalysisProxyEvents_InkAnalyzerStateChangingEventHandler InkAnalyzerStateChanging;
+        public virtual extern event _IAnalysisProxyEvents_ContextNodePropertiesUpdatedEventHandler ContextNodePropertiesUpdated;
+        public virtual extern event _IAnalysisProxyEvents_PopulateContextNodeEventHandler PopulateContextNode;
+        public virtual extern event _IAnalysisProxyEvents_ContextNodeCreatedEventHandler ContextNodeCreated;
+        public virtual extern event _IAnalysisProxyEvents_ContextNodeDeletingEventHandler ContextNodeDeleting;
+        public virtual extern event _IAnalysisProxyEvents_ContextNodeReparentingEventHandler ContextNodeReparenting;
+        public virtual extern event _IAnalysisProxyEvents_ContextNodeMovingToPositionEventHandler ContextNodeMovingToPosition;
+        public virtual extern event _IAnalysisProxyEvents_StrokesReparentedEventHandler StrokesReparented;
+        public virtual extern event _IAnalysisProxyEvents_NewStrokesLoadedEventHandler NewStrokesLoaded;
+        public virtual extern event _IAnalysisProxyEvents_ContextNodeLinkAddingEventHandler ContextNodeLinkAdding;
+        public virtual extern event _IAnalysisProxyEvents_ContextNodeLinkDeletingEventHandler ContextNodeLinkDeleting;
+    }
+
+
+    /// <summary>
+    /// The interface InkAnalyzerClass implements. COM calls it by vtable slot, so its members keep
+    /// InkAnalyzerClass's order and signatures exactly. The server's IID is not known here: this
+    /// Guid is a new one, so a real server would not hand out this interface under it.
+    /// </summary>
+    [ComImport, InterfaceType((short)1), Guid("2DD0AC42-7941-4C25-8F73-15A2469512D2")]
+    public interface IInkAnalyzer
+    {
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void GetDirtyRegion([MarshalAs(UnmanagedType.Interface)] out AnalysisRegion ppDirtyRegion);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void SetDirtyRegion([In, MarshalAs(UnmanagedType.Interface)] AnalysisRegion pDirtyRegion);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void SetStrokeType([In] int lStrokeId, [In] StrokeType StrokeType);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void SetStrokesType([In] uint ulStrokeIdCount, [In] ref int plStrokes, [In] StrokeType StrokeType);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void GetStrokeType([In] int lStrokeId, out StrokeType pStrokeType);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void SetStrokeLanguageId([In] int lStrokeId, [In] int lLanguageId);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void SetStrokesLanguageId([In] uint ulStrokeIdCount, [In] ref int plStrokes, [In] int lStrokesLCID);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void GetStrokeLanguageId([In] int strokeId, out int plLanguageId);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void GetRootNode([MarshalAs(UnmanagedType.Interface)] out IContextNode ppRootNode);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void BackgroundAnalyze();
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void Analyze([MarshalAs(UnmanagedType.Interface)] out IAnalysisStatus ppStatus);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void IsAnalyzing(out bool pbAnalyzing);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void Reconcile();
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void TransactionalReconcile([In] int lTimeLimit, out bool pbMoreToReconcile);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void Abort([MarshalAs(UnmanagedType.Interface)] out AnalysisRegion ppAbortedRegion);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void GetInkAnalysisRecognizersByPriority([MarshalAs(UnmanagedType.Interface)] out IInkAnalysisRecognizers ppInkAnalysisRecognizers);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void GetRecognizedString([MarshalAs(UnmanagedType.BStr)] out string pbstrRecognizedString);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void AddStroke([In] int lStrokeId, [In] uint ulStrokePacketDataCount, [In] ref int plStrokePacketData, [In] uint ulStrokePacketDescriptionCount, [In] ref Guid pStrokePacketDescriptionGuids, [MarshalAs(UnmanagedType.Interface)] out IContextNode ppContextNodeStrokeAddedTo);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void AddStrokes([In] uint ulStrokeIdsCount, [In] ref int plStrokeIds, [In] uint ulStrokePacketDescriptionCount, [In] ref Guid pStrokePacketDescriptionGuids, [In] ref uint pulPacketDataCountPerStroke, [In] ref int plStrokePacketData, [MarshalAs(UnmanagedType.Interface)] out IContextNode ppContextNodeStrokeAddedTo);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void AddStrokeForLanguage([In] int lStrokeId, [In] int lStrokeLCID, [In] uint ulStrokePacketDataCount, [In] ref int plStrokePacketData, [In] uint ulStrokePacketDescriptionCount, [In] ref Guid pStrokePacketDescriptionGuids, [MarshalAs(UnmanagedType.Interface)] out IContextNode ppContextNodeStrokeAddedTo);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void AddStrokesForLanguage([In] uint ulStrokeIdsCount, [In] ref int plIdofStrokesToAdd, [In] int lStrokesLCID, [In] uint ulStrokePacketDescriptionCount, [In] ref Guid pStrokePacketDescriptionGuids, [In] ref uint pulPacketDataCountPerStroke, [In] ref int plStrokePacketData, [MarshalAs(UnmanagedType.Interface)] out IContextNode ppContextNodeStrokeAddedTo);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void ClearStrokeData([In] int lStrokeId);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void RemoveStroke([In] int lStrokeId);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void RemoveStrokes([In] uint ulStrokeIdCount, [In] ref int plStrokeIds);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void UpdateStrokesData([In] uint ulStrokeIdsCount, [In] ref int plStrokeIds, [In] uint ulStrokePacketDescriptionCount, [In] ref Guid pStrokePacketDescriptionGuids, [In] ref uint pulPacketDataCountPerStroke, [In] ref int plStrokePacketData);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void GetAnalysisModes(out AnalysisModes pAnalysisMode);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void SetAnalysisModes([In] AnalysisModes analysisMode);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void CreateAnalysisHint([MarshalAs(UnmanagedType.Interface)] out IContextNode ppAnalysisHint);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void DeleteAnalysisHint([In, MarshalAs(UnmanagedType.Interface)] IContextNode pHintToDelete);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void GetAnalysisHints([MarshalAs(UnmanagedType.Interface)] out IContextNodes ppAnalysisHints);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void GetAnalysisHintsByName([In, MarshalAs(UnmanagedType.BStr)] string hintName, [MarshalAs(UnmanagedType.Interface)] out IContextNodes ppAnalysisHints);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void CreateContextNodes([MarshalAs(UnmanagedType.Interface)] out IContextNodes ppContextNodes);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void GetAlternatesForContextNodes([In, MarshalAs(UnmanagedType.Interface)] IContextNodes pContextNodes, [In] uint ulMaximumAlternates, [MarshalAs(UnmanagedType.Interface)] out IAnalysisAlternates ppAlternates);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void GetAlternatesForStrokes([In] uint ulStrokeIdsCount, [In] ref int plStrokes, [In] uint ulMaximumAlternates, [MarshalAs(UnmanagedType.Interface)] out IAnalysisAlternates ppAlternates);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void GetAlternates([MarshalAs(UnmanagedType.Interface)] out IAnalysisAlternates ppAlternates);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void ModifyTopAlternate([In, MarshalAs(UnmanagedType.Interface)] IAnalysisAlternate pAlternate);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void ModifyTopAlternateWithConfirmation([In, MarshalAs(UnmanagedType.Interface)] IAnalysisAlternate alternate, [In] bool fconfirmAutomatically);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void CreateCustomRecognizer([In] ref Guid pInkAnalysisRecognizerId, [MarshalAs(UnmanagedType.Interface)] out IContextNode ppContextNode);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void AddStrokeToCustomRecognizer([In] int lStrokeId, [In] uint ulStrokePacketDataCount, [In] ref int plStrokePacketData, [In] uint ulStrokePacketDescriptionCount, [In] ref Guid pStrokePacketDescriptionGuids, [In, MarshalAs(UnmanagedType.Interface)] IContextNode pCustomRecognizer, [MarshalAs(UnmanagedType.Interface)] out IContextNode ppContextNodeStrokeAddedTo);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void AddStrokesToCustomRecognizer([In] uint ulStrokeIdsCount, [In] ref int plStrokeIds, [In] uint ulStrokePacketDescriptionCount, [In] ref Guid pStrokePacketDescriptionGuids, [In] ref uint pulPacketDataCountPerStroke, [In] ref int plStrokePacketData, [In, MarshalAs(UnmanagedType.Interface)] IContextNode pCustomRecognizer, [MarshalAs(UnmanagedType.Interface)] out IContextNode ppContextNodeStrokeAddedTo);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void FindNode([In] ref Guid pId, [MarshalAs(UnmanagedType.Interface)] out IContextNode ppContextNodeFound);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void FindLeafNodes([MarshalAs(UnmanagedType.Interface)] out IContextNodes ppContextNodesFound);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void FindInkLeafNodesForStrokes([In] uint ulStrokeIdsCount, [In] ref int plStrokeIds, [MarshalAs(UnmanagedType.Interface)] out IContextNodes ppContextNodesFound);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void FindInkLeafNodes([MarshalAs(UnmanagedType.Interface)] out IContextNodes ppContextNodesFound);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void FindNodesOfType([In] ref Guid pNodeType, [MarshalAs(UnmanagedType.Interface)] out IContextNodes ppContextNodesFound);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void FindNodesOfTypeForStrokes([In] ref Guid pNodeType, [In] uint ulStrokeIdsCount, [In] ref int plStrokeIds, [MarshalAs(UnmanagedType.Interface)] out IContextNodes ppContextNodesFound);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void FindNodesOfTypeInSubTree([In] ref Guid pNodeType, [In, MarshalAs(UnmanagedType.Interface)] IContextNode pContextNodeToSearchFrom, [MarshalAs(UnmanagedType.Interface)] out IContextNodes ppContextNodesFound);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void FindNodesWithCallBack([In, MarshalAs(UnmanagedType.Interface)] IMatchesCriteriaCallBack pCriteria, [MarshalAs(UnmanagedType.Interface)] out IContextNodes ppContextNodesFound);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void FindNodesWithCallBackInSubTree([In, MarshalAs(UnmanagedType.Interface)] IMatchesCriteriaCallBack pCriteria, [In, MarshalAs(UnmanagedType.Interface)] IContextNode pContextNodeToSearchFrom, [MarshalAs(UnmanagedType.Interface)] out IContextNodes ppContextNodesFound);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void LoadResults([In] uint ulDataSize, [In] ref byte pbSerializedData, [In] uint ulStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, out bool pfRetVal);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void SaveResults([In] uint ulMappedStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, [In, NET::Out] ref uint pulSerializedDataSize, [NET::Out] IntPtr ppbSerializedData);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void SaveResultsForNodes([In] uint ulMappedStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, [In, MarshalAs(UnmanagedType.Interface)] IContextNodes pContextNodes, [In, NET::Out] ref uint pulSerializedDataSize, [NET::Out] IntPtr ppbSerializedData);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void SaveResultsForStrokes([In] uint ulMappedStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, [In] uint ulStrokeIdCount, [In] ref int plStrokeIds, [In, NET::Out] ref uint pulSerializedDataSize, [NET::Out] IntPtr ppbSerializedData);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void GetNodesFromTextRange([In, Out] ref int plStart, [In, Out] ref int plLength, [MarshalAs(UnmanagedType.Interface)] out IContextNodes ppContextNodes, [In, MarshalAs(UnmanagedType.Interface)] IContextNodes pNodesToSearch = null);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void GetTextRangeFromNodes(out int plStart, out int plLength, [In, MarshalAs(UnmanagedType.Interface)] IContextNodes pNodesToSearch);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void Search([In, MarshalAs(UnmanagedType.BStr)] string bstrPhraseToMatch, [In, NET::Out] ref uint pulSearchResultCount, [NET::Out] IntPtr ppulStrokeCountPerResult, [In, NET::Out] ref uint pulStrokeIdsCount, [NET::Out] IntPtr ppulStrokeIds);
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        void SearchWithLanguageId([In, MarshalAs(UnmanagedType.BStr)] string bstrPhraseToMatch, [In] int lSearchStringLanguageId, [In, NET::Out] ref uint pulSearchResultCount, [NET::Out] IntPtr ppulStrokeCountPerResult, [In, NET::Out] ref uint pulStrokeIdsCount, [NET::Out] IntPtr ppulStrokeIds);
+    }
+
+    /// <summary>
+    /// The coclass interface: every event hands the analyzer as this type, and CoClass lets
+    /// "new InkAnalyzer()" create an InkAnalyzerClass.
+    /// </summary>
+    [ComImport, Guid("2DD0AC42-7941-4C25-8F73-15A2469512D2"), CoClass(typeof(InkAnalyzerClass))]
+    public interface InkAnalyzer : IInkAnalyzer, _IAnalysisEvents_Event
+    {
     }
 
     /// <summary>
@@ -222,5 +376,19 @@ namespace COMINKANALYSISLib
 
     [ComVisible(false)]
     public delegate void _IAnalysisEvents_ActivityEventHandler();
+
+    /// <summary>
+    /// The .NET events of _IAnalysisEvents, one per callback. Adding a handler goes to
+    /// _IAnalysisEvents_EventProvider, which advises a sink on the server's connection point.
+    /// </summary>
+    [ComEventInterface(typeof(_IAnalysisEvents), typeof(_IAnalysisEvents_EventProvider)), ComVisible(false)]
+    public interface _IAnalysisEvents_Event
+    {
+        event _IAnalysisEvents_ResultsUpdatedEventHandler ResultsUpdated;
+        event _IAnalysisEvents_IntermediateResultsUpdatedEventHandler IntermediateResultsUpdated;
+        event _IAnalysisEvents_ActivityEventHandler Activity;
+        event _IAnalysisEvents_UpdateStrokesCacheEventHandler UpdateStrokesCache;
+        event _IAnalysisEvents_ReadyToReconcileEventHandler ReadyToReconcile;
+    }
 
 }

@@ -637,6 +637,29 @@ namespace COMINKANALYSISLib
 			m_ConnectionPointContainer = (IConnectionPointContainer) container;
 		}
 
+		/// <summary>
+		/// Unadvises every sink still listed and releases the connection point. A failure here is
+		/// dropped: this is cleanup, and nothing is left to hand it to.
+		/// </summary>
+		public void Finalize()
+		{
+			Monitor.Enter(this);
+			try
+			{
+				if (m_ConnectionPoint == null) return;
+				foreach (_IAnalysisProxyEvents_SinkHelper sink in m_aEventSinkHelpers)
+					m_ConnectionPoint.Unadvise(sink.m_dwCookie);
+				Marshal.ReleaseComObject(m_ConnectionPoint);
+			}
+			catch (Exception)
+			{
+			}
+			finally
+			{
+				Monitor.Exit(this);
+			}
+		}
+
 		public void Dispose()
 		{
 			Finalize();
