@@ -5,11 +5,11 @@ Public Class iButton
     Public h_C As Integer = 5
     Public w_C As Integer = 5
     Private Sub iButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
-        ' Shrinks only from the hover size: with 65 and 5, 70 becomes 55, the base minus twice the
-        ' step.
+        ' Shrinks only from the hover size, back to the base size: with 65 and 5, 70 becomes 65,
+        ' and MouseUp grows it to 70 again.
         If Me.Height = h + h_C Then
-            Me.Height = h - h_C - h_C
-            Me.Width = w - w_C - w_C
+            Me.Height = h
+            Me.Width = w
         End If
     End Sub
     Private Sub iButton_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseHover

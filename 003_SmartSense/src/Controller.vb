@@ -70,10 +70,10 @@ Public Class Controller
             If StrComp(g_, c.Name.ToString) = 0 Then
                 Dim lb As ListBox = c
                 For Each s As String In c.Items
-
-                    s = s.Replace("{", "").Replace("}", "").Replace(";", "")
-                    CommandRunner.Execute(CommandRunner.SeperateCodenParameter(s)(0), CommandRunner.SeperateCodenParameter(s)(1))
-
+                    ' An item holds a whole block's text, so each ";"-separated command runs in turn.
+                    For Each cmd As String In CommandRunner.SeperateByChar(s.Replace("{", "").Replace("}", ""), ";")
+                        CommandRunner.Execute(CommandRunner.SeperateCodenParameter(cmd)(0), CommandRunner.SeperateCodenParameter(cmd)(1))
+                    Next
                 Next
                 Exit For
             End If

@@ -29,7 +29,7 @@ Public Class PhoneUI
 
     End Sub
 
-    Private Sub n1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles n1.MouseMove, n2.MouseMove, n3.MouseMove, n4.MouseMove, n5.MouseMove, n6.MouseMove, n7.MouseMove, n8.MouseMove, n9.MouseMove, n0.MouseMove, nCall.MouseMove, nB.MouseMove, nClear.MouseMove
+    Private Sub n1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles n1.MouseMove, n2.MouseMove, n3.MouseMove, n4.MouseMove, n5.MouseMove, n6.MouseMove, n7.MouseMove, n8.MouseMove, n9.MouseMove, n0.MouseMove, nCall.MouseMove, nB.MouseMove, nClear.MouseMove, nS.MouseMove, nH.MouseMove
         ' Button1 overlays the hovered key, and its Tag records which key was hit.
         Button1.Bounds = sender.Bounds
         Dim sndr As Object = sender.Name
