@@ -26,7 +26,6 @@ Public Class Form1
         programfolder = Application.StartupPath
         ' Apps.csv holds one app a line: Name,File,Image,StartupTime,ButtonName.
         For Each line As String In IO.File.ReadAllLines(Application.StartupPath & "\Apps.csv")
-            If line.Trim = "" Then Continue For
             Dim f As String() = CommandRunner.CSV(line)
             Dim app As New App(f(0), f(1), My.Resources.ResourceManager.GetObject(f(2)), f(3), f(4))
             Apps.Add(app)
