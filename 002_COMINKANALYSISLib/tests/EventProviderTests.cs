@@ -89,3 +89,19 @@ public class EventProviderTests
         Assert.Empty(Analysis.Sinks);
     }
 }
+
+// COM calls the analyzer and the region by vtable slot: each coclass declares its interface's
+// methods in the interface's order.
+public class VtableOrderTests
+{
+    static string[] Methods(Type t) => t.GetMethods(BindingFlags.Public | BindingFlags.Instance | BindingFlags.DeclaredOnly).Where(m => !m.IsSpecialName).Select(m => m.ToString()).ToArray();
+
+    [Theory]
+    [InlineData(typeof(InkAnalyzerClass), typeof(IInkAnalyzer))]
+    [InlineData(typeof(AnalysisRegionClass), typeof(IAnalysisRegion))]
+    public void ClassesDeclareTheirInterfacesMethodsInOrder(Type coclass, Type vtable)
+    {
+        Assert.True(vtable.IsAssignableFrom(coclass));
+        Assert.Equal(Methods(vtable), Methods(coclass));
+    }
+}

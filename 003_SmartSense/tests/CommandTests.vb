@@ -14,6 +14,20 @@ Public Class CommandTests
     End Sub
 
     <Fact>
+    Public Sub FacebookButtonOpensTheFacebookPage()
+        OnUI(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.Form1.IButtonFacebook, {EventArgs.Empty}))
+        Assert.True(OnUI(Function() Forms.Form1.PageCollection1.SelectedTab.Text = "facebook" AndAlso
+                                    TypeOf Forms.Form1.PageCollection1.SelectedTab.Controls(0) Is FacebookPanel))
+    End Sub
+
+    <Fact>
+    Public Sub BrowserOpensOnTheLinkItIsHanded()
+        OnUI(Sub() Forms.BROWSER.Navigate("about:blank"))
+        Assert.True(OnUI(Function() Forms.BROWSER.Visible))
+        OnUI(Sub() Forms.BROWSER.Close())
+    End Sub
+
+    <Fact>
     Public Sub StartOpensARemoteApplicationPage()
         Dim script As String = Path.GetFullPath("wait.sh")
         File.WriteAllText(script, "#!/bin/sh" & vbLf & "sleep 2" & vbLf)
