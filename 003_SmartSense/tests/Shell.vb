@@ -12,6 +12,11 @@ Public Module Shell
         ui.SetApartmentState(ApartmentState.STA)
         ui.IsBackground = True
         ui.Start()
+        ' At the runner's exit the program ends as closing it ends it, not aborted amid a paint.
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                            OnUI(Sub() Application.Exit())
+                                                            ui.Join(10000)
+                                                        End Sub
         Dim deadline As Date = Now.AddSeconds(30)
         Do Until Application.OpenForms("Form1") IsNot Nothing AndAlso Application.OpenForms("Form1").Visible
             If Now > deadline Then Throw New TimeoutException("SmartSense's main window did not open")
@@ -39,17 +44,21 @@ Public Module Shell
         Return OnUI(Function() Global.SmartSense.CommandRunner.Execute(command, parameter))
     End Function
 
-    ''' <summary>Shows a form with a focused text box, for the keys that the commands send.</summary>
+    ''' <summary>Shows a form with a focused text box, for the keys that the commands send, and waits until it is active.</summary>
     Public Function FocusedTextBox() As TextBox
-        Return OnUI(Function()
-                        Dim f As New Form With {.Text = "typing"}
-                        Dim t As New TextBox With {.Multiline = True, .Dock = DockStyle.Fill}
-                        f.Controls.Add(t)
-                        f.Show()
-                        f.Activate()
-                        t.Focus()
-                        Return t
-                    End Function)
+        Dim t As TextBox = OnUI(Function()
+                                    Dim f As New Form With {.Text = "typing"}
+                                    f.Controls.Add(New TextBox With {.Multiline = True, .Dock = DockStyle.Fill})
+                                    f.Show()
+                                    Return f.Controls(0)
+                                End Function)
+        WaitFor(Function()
+                    If Form.ActiveForm Is t.FindForm() AndAlso t.Focused Then Return True
+                    t.FindForm().Activate()
+                    t.Focus()
+                    Return False
+                End Function)
+        Return t
     End Function
 
     ''' <summary>Waits, with the UI thread running, until the check holds on it.</summary>
