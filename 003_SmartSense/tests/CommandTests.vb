@@ -127,10 +127,15 @@ Public Class CommandTests
     <Fact>
     Public Sub KeyboardPopsUpToTheBottomEdgeAndDownToAStrip()
         Dim bottom As Integer = Screen.PrimaryScreen.Bounds.Height
-        Dim top As Func(Of String, Integer) = Function(command) OnUI(Function()
-                                                                          CommandRunner.Execute(command, "")
-                                                                          Return Forms.KBOARD.Top
-                                                                      End Function)
+        ' Openbox moves the window in its own time and Mono then reads back where it stands, so each
+        ' command waits until the last move is done: "switchkboardpop" reads the position.
+        Dim top As Func(Of String, Integer) = Function(command)
+                                                  Threading.Thread.Sleep(500)
+                                                  Return OnUI(Function()
+                                                                  CommandRunner.Execute(command, "")
+                                                                  Return Forms.KBOARD.Top
+                                                              End Function)
+                                              End Function
         Dim height As Integer = OnUI(Function() Forms.KBOARD.Height)
         Assert.Equal(bottom - height, top("kboardpopup"))
         Assert.Equal(bottom - 20, top("kboardpopdown"))
