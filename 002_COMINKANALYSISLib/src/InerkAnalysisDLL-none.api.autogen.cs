@@ -16,12 +16,11 @@ namespace COMINKANALYSISLib {
         AnalysisModes_Personalization = 8,
         
         /// <summary>
-        /// 13 is 8 | 4 | 1, so the default turns on Personalization and StrokeCacheAutoCleanup plus
-        /// bit 1, which has no named member here, and leaves out AutomaticReconciliation (2). The
-        /// enum has no FlagsAttribute, so ToString prints a combined value such as 13 or 6 as a
-        /// plain number.
+        /// 14 is 8 | 4 | 2, so the default turns on Personalization, StrokeCacheAutoCleanup and
+        /// AutomaticReconciliation. The enum has no FlagsAttribute, so ToString prints a combined
+        /// value such as 6 as a plain number.
         /// </summary>
-        AnalysisModes_Default = 13,
+        AnalysisModes_Default = 14,
     }
     
     /// <summary>

@@ -105,3 +105,10 @@ public class VtableOrderTests
         Assert.Equal(Methods(vtable), Methods(coclass));
     }
 }
+
+public class AnalysisModesTests
+{
+    [Fact]
+    public void DefaultTurnsOnTheThreeNamedModes() =>
+        Assert.Equal(AnalysisModes.AnalysisModes_AutomaticReconciliation | AnalysisModes.AnalysisModes_StrokeCacheAutoCleanup | AnalysisModes.AnalysisModes_Personalization, AnalysisModes.AnalysisModes_Default);
+}
