@@ -44,11 +44,17 @@ Public Class App
         ' One tick per second, so Startuptime counts roughly in seconds.
         timer1.Interval = 1000
         timer1.Enabled = True
+        i = 0
 
         'SHOW WINDOW
 
         pinfo = New ProcessStartInfo(File)
         p = Process.Start(pinfo)
+        ' A program that can't start stops the timer, so no page is built for it.
+        If Err.Number <> 0 Then
+            timer1.Enabled = False
+            Exit Sub
+        End If
 
         ' Waits until the program is idle for input, so that its main window handle can be
         ' minimized.
@@ -60,7 +66,7 @@ Public Class App
             If Ctrl.Name.ToString.ToLower = ButtonName.ToLower Then
                 ' The "Initialized" tag marks a button that already holds a progress bar. That bar
                 ' is reset and reused, and no second bar is added.
-                If Ctrl.Tag.ToString.Equals("Initialized") Then
+                If "Initialized".Equals(Ctrl.Tag) Then
 
                     For Each c In Ctrl.Controls
                         If c.GetType.Equals(Me.ProgressBar1.GetType) Then

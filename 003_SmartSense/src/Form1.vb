@@ -31,7 +31,6 @@ Public Class Form1
             Apps.Add(app)
             Dim b As New iButton
             b.Name = app.ButtonName
-            b.Tag = ""
             b.BackgroundImage = app.Image
             b.BackgroundImageLayout = ImageLayout.Stretch
             AddHandler b.Click, AddressOf app.Start
