@@ -10,6 +10,8 @@ Public Class Controller
                     c2.items.clear()
             End Select
         Next
+        ' A file that can't be read leaves the text empty, not the previous file's.
+        c.RichTextBox1.Text = ""
         c.RichTextBox1.Text = My.Computer.FileSystem.ReadAllText(file)
         Dim s As String = ""
         For Each l As String In c.RichTextBox1.Lines
@@ -39,7 +41,8 @@ Public Class Controller
         c.ListBox1.SelectedIndex = 0
 
         c.Timer1.Interval = 100
-        c.Timer1.Enabled = True
+        ' With no items there is nothing to select, so the timer runs only when there are.
+        c.Timer1.Enabled = c.ListBox1.Items.Count > 0
     End Sub
 
     Private Sub Timer1_Tick() Handles Timer1.Tick
