@@ -27,6 +27,7 @@ Public Class MsgX
         ' Opacity clamps values below zero to 0, so this test is reached even if 0.01 steps never
         ' land exactly on zero.
         If Opacity = 0 Then
+            timer_.Enabled = False
             Close()
         Else
             Opacity = Opacity - 0.01

@@ -4,7 +4,7 @@ Public Class PhoneUI
         Dim thischar As Double
         thischar = Me.Opacity
         ' This Close runs again with shutdownx already True, so FormClosing lets it through.
-        If thischar = 0 Then Me.Close() : Exit Sub
+        If thischar = 0 Then timer11.Enabled = False : Me.Close() : Exit Sub
         Me.Opacity = thischar - 0.01
     End Sub
     Dim WithEvents timer11 As New Timer
@@ -117,9 +117,8 @@ Public Class PhoneUI
 
     Private Sub PhoneUI_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.WindowState = Windows.Forms.FormWindowState.Normal 'Just incase the form is maximized.  Because the form must never be maximized.
-        ' Every resize fixes the size at 203x372 and moves the form to five times the primary
-        ' screen size, e.g. 9600,5400 on 1920x1080.
-        Me.SetBounds(Screen.PrimaryScreen.Bounds.Width * 5, Screen.PrimaryScreen.Bounds.Height * 5, 203, 372)
+        ' Every resize fixes the size at 203x372 and leaves the form where it stands.
+        Me.SetBounds(0, 0, 203, 372, BoundsSpecified.Size)
     End Sub
 
     Private Sub n9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles n9.Click
