@@ -6,17 +6,17 @@ Imports System.Text
 ''' spoken dates into day, month and year.
 ''' </summary>
 Module API
-    Public Declare Function ShowWindow Lib "user32" (ByVal hwnd As Long, ByVal nCmdShow As Long) As Long
+    Public Declare Function ShowWindow Lib "user32" (ByVal hwnd As IntPtr, ByVal nCmdShow As Integer) As Integer
     Public Const SW_MAXIMIZE = 3
     Public Const SW_SHOW = 5
-    Public Declare Function GetForegroundWindow Lib "user32" () As Long
-    Public Declare Function MoveWindow Lib "user32.dll" (ByVal hwnd As Long, ByVal x As Long, ByVal y As Long, ByVal nWidth As Long, ByVal nHeight As Long, ByVal bRepaint As Long) As Long
+    Public Declare Function GetForegroundWindow Lib "user32" () As IntPtr
+    Public Declare Function MoveWindow Lib "user32.dll" (ByVal hwnd As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal bRepaint As Integer) As Integer
     Public Declare Function IsWindowVisible Lib "user32.dll" (ByVal hwnd As IntPtr) As Boolean
-    Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Long
+    Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
 
-    Public Declare Function FindWindowEx Lib "user32" Alias "FindWindowExA" (ByVal hWnd1 As Long, ByVal hWnd2 As Long, ByVal lpsz1 As String, ByVal lpsz2 As String) As Long
+    Public Declare Function FindWindowEx Lib "user32" Alias "FindWindowExA" (ByVal hWnd1 As IntPtr, ByVal hWnd2 As IntPtr, ByVal lpsz1 As String, ByVal lpsz2 As String) As IntPtr
 
-    Public Declare Function SendMessageLong Lib "user32" Alias "SendMessageA" (ByVal hwnd As Long, ByVal wMsg As Long, ByVal wParam As Long, ByVal lParam As Long) As Long
+    Public Declare Function SendMessageLong Lib "user32" Alias "SendMessageA" (ByVal hwnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
     Public Const LB_SETCURSEL = 390
     'Header - User Defined_Type
     'Cmpnt - RECT
@@ -26,9 +26,9 @@ Module API
     'Cmpnt - Bottom
     Public Declare Function GetWindowRect Lib "user32" (ByVal hwnd As Integer, ByRef lpRect As RECT) As Integer
 
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
-    Public Declare Function SetWindowPos Lib "user32" (ByVal hwnd As Long, ByVal hWndInsertAfter As Long, ByVal x As Long, ByVal y As Long, ByVal cx As Long, ByVal cy As Long, ByVal wFlags As Long) As Long
+    Public Declare Function SetWindowPos Lib "user32" (ByVal hwnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal wFlags As Integer) As Integer
 
     Public Structure RECT
         Dim Left As Integer
@@ -37,7 +37,7 @@ Module API
         Dim Bottom As Integer
     End Structure
 
-    Public Declare Function SetCursorPos Lib "user32" Alias "SetCursorPos" (ByVal p As Point) As Long
+    Public Declare Function SetCursorPos Lib "user32" Alias "SetCursorPos" (ByVal p As Point) As Integer
 
     Public Declare Sub GetWindowText Lib "user32.dll" Alias "GetWindowTextA" (ByVal hWnd As Integer, ByVal lpString As StringBuilder, ByVal nMaxCount As Integer)
 
@@ -64,7 +64,7 @@ Module API
 
     ''' <summary>
     ''' Does nothing while Form1.mute is True. Because of On Error Resume Next, a failing step is
-    ''' skipped and the later steps still run.
+    ''' skipped and the later steps still run, but the synthesizer starts only once "Text" is written.
     ''' </summary>
     Public Sub Speak(ByVal Text As String)
         On Error Resume Next
@@ -75,8 +75,9 @@ Module API
                 MsgX.ShowMessage(Text, 3050)
                 ' The file "Text" in the working directory is overwritten, not appended, before
                 ' SpeechSynthesis.exe starts.
+                Err.Clear()
                 My.Computer.FileSystem.WriteAllText("Text", Text, False)
-                Process.Start("SpeechSynthesis.exe")
+                If Err.Number = 0 Then Process.Start("SpeechSynthesis.exe")
         End Select
     End Sub
 
@@ -121,16 +122,20 @@ Module API
             m = 12
         End If
 
-        ' Day-first form. Only a year from 2000 to 2099 at the very end is recognised. For
-        ' "21march2024" this gives day 21, month 3 and year 2024.
+        ' Day-first or month-first form. Only a year from 2000 to 2099 at the very end is
+        ' recognised. For "21march2024" or "march212024" this gives day 21, month 3 and year 2024.
         If Text Like "*#*20##" Then
             y = Microsoft.VisualBasic.Right(Text, 4)
             ' A day with two leading digits is read in full. Otherwise only the single leading
-            ' digit is used.
+            ' digit is used. With no leading digit, the day is the one or two digits before the year.
             If Text Like "##*" Then
                 d = Microsoft.VisualBasic.Left(Text, 2)
             ElseIf Text Like "#*" Then
                 d = Microsoft.VisualBasic.Left(Text, 1)
+            ElseIf Text Like "*##20##" Then
+                d = Mid(Text, Len(Text) - 5, 2)
+            ElseIf Text Like "*#20##" Then
+                d = Mid(Text, Len(Text) - 4, 1)
             End If
 
         ElseIf Text Like "20##*#*" Then
