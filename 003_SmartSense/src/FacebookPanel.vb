@@ -14,9 +14,9 @@ Public Class FacebookPanel
     End Sub
     Private Sub WebBrowser1_Navigating(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs) Handles WebBrowser1.Navigating
         On Error Resume Next
-        ' Only URLs containing this text stay here; any other target is cancelled and opened in
-        ' the main browser instead.
-        If e.Url.ToString.Contains("www.facebook.com") Then
+        ' Only pages on this host stay here; any other target is cancelled and opened in the main
+        ' browser instead.
+        If e.Url.Host = "www.facebook.com" Then
             Exit Sub
         Else
             e.Cancel = True

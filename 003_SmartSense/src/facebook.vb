@@ -9,8 +9,8 @@ Public Class facebook
     End Sub
 
     Private Sub IButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IButton7.Click
-        ' The search text replaces %s exactly as typed.
-        WebBrowser1.Navigate("http://www.facebook.com/search/?src=os&q=%s".Replace("%s", RichTextBox1.Text))
+        ' Escaping keeps spaces, ampersands or hash signs inside q; "a b" becomes "a%20b".
+        WebBrowser1.Navigate("http://www.facebook.com/search/?src=os&q=%s".Replace("%s", Uri.EscapeDataString(RichTextBox1.Text)))
     End Sub
 
     Private Sub WebBrowser1_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
@@ -21,7 +21,7 @@ Public Class facebook
         ' Errors are ignored. Cancel is set before the hand-off, so a failing BROWSER.Navigate
         ' still keeps the page from loading here.
         On Error Resume Next
-        If e.Url.ToString.Contains("www.facebook.com") Then
+        If e.Url.Host = "www.facebook.com" Then
         Else
             e.Cancel = True
             BROWSER.Navigate(e.Url.ToString)
