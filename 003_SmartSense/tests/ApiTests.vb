@@ -15,6 +15,7 @@ Public Class ApiTests
     <Fact>
     Public Sub SpokenDatesGiveDayMonthAndYear()
         Assert.Equal({21, 3, 2024}, API.formatDate("21st of March 2024"))
+        Assert.Equal({21, 3, 2024}, API.formatDate("March 21st 2024"))
         Assert.Equal({5, 3, 2024}, API.formatDate("2024 March 5"))
         Assert.Equal({0, 3, 0}, API.formatDate("21st of March"))
     End Sub

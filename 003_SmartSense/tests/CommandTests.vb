@@ -45,11 +45,27 @@ Public Class CommandTests
     End Sub
 
     <Fact>
-    Public Sub RunAppShowsProgressOnItsButtonThenAnAppPage()
-        Assert.Equal("OK", Run("runapp", "calc.exe"))
-        Assert.True(OnUI(Function() Forms.Form1.Panel24.Controls("calc").Tag.Equals("Initialized") AndAlso
-                                    Forms.Form1.Panel24.Controls("calc").Controls.OfType(Of ProgressBar).Single().Visible))
-        Assert.True(WaitFor(Function() Forms.Form1.PageCollection1.SelectedTab.Text = "App: Calculator"))
+    Public Sub RunAppShowsProgressOnItsButtonThenAnAppPageOnEveryRun()
+        File.WriteAllText("calc.exe", "#!/bin/sh" & vbLf & "sleep 2" & vbLf)
+        Process.Start("chmod", "+x calc.exe").WaitForExit()
+        Dim bar As Func(Of ProgressBar) = Function() Forms.Form1.Panel24.Controls("calc").Controls.OfType(Of ProgressBar).Single()
+        Dim pages As Func(Of Integer) = Function() Forms.Form1.PageCollection1.TabCount
+        For Each started As Integer In {1, 2}
+            Dim before As Integer = OnUI(pages)
+            Assert.Equal("OK", Run("runapp", "calc.exe"))
+            Assert.True(OnUI(Function() Forms.Form1.Panel24.Controls("calc").Tag.Equals("Initialized") AndAlso bar().Visible))
+            ' Calculator's StartupTime is 2: half way, and still no page.
+            Assert.True(WaitFor(Function() bar().Value = 50 AndAlso pages() = before))
+            Assert.True(WaitFor(Function() pages() = before + 1 AndAlso Forms.Form1.PageCollection1.SelectedTab.Text = "App: Calculator"))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub RunAppOfAProgramThatCannotStartShowsNoProgressAndOpensNoPage()
+        Dim pages As Integer = OnUI(Function() Forms.Form1.PageCollection1.TabCount)
+        Run("runapp", "iexplore.exe")
+        Assert.Empty(OnUI(Function() Forms.Form1.Panel24.Controls("iexplore").Controls.OfType(Of ProgressBar).ToArray()))
+        Assert.False(WaitFor(Function() Forms.Form1.PageCollection1.TabCount <> pages, 5))
     End Sub
 
     <Fact>
@@ -93,6 +109,9 @@ Public Class CommandTests
         Run("showphoneui")
         Dim first As PhoneUI = OnUI(Function() Forms.PhoneUI)
         Assert.True(OnUI(Function() first.Visible))
+        ' A resize gives it back its own size, where it stands on the screen.
+        OnUI(Sub() first.Height = 300)
+        Assert.True(OnUI(Function() first.Size = New Size(203, 372) AndAlso Screen.PrimaryScreen.Bounds.Contains(first.Bounds)))
         OnUI(Sub() first.Close())
         Assert.True(WaitFor(Function() first.IsDisposed))
         Run("showphoneui")
@@ -159,6 +178,18 @@ Public Class CommandTests
             Run("recognizemotiongesture", "star")
             Assert.Equal("z", OnUI(Function() Forms.Form1.TempKey))
             Assert.Equal("two at once", OnUI(Function() Forms.Form1.SpeechLBL.Text))
+        Finally
+            Run("gamemodeoff")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AGestureFileWithNoBlocksLeavesTheGesturesEmptyAndTheShellRunning()
+        File.WriteAllText("Empty.ctl", "")
+        OnUI(Sub() Controller.LoadFromFile("Empty.ctl"))
+        Try
+            Threading.Thread.Sleep(500)
+            Assert.Equal(0, OnUI(Function() Forms.Controller.g_Circle.Items.Count))
         Finally
             Run("gamemodeoff")
         End Try
