@@ -3,7 +3,6 @@ namespace COMINKANALYSISLib
     using System;
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;
-    using NET = System.Runtime.InteropServices;
 
     /// <summary>
     /// Values travel across COM as plain integers. Keep the explicit 100, 200 and 201 as they are,
@@ -144,19 +143,19 @@ namespace COMINKANALYSISLib
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
         public virtual extern void LoadResults([In] uint ulDataSize, [In] ref byte pbSerializedData, [In] uint ulStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, out bool pfRetVal);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
-        public virtual extern void SaveResults([In] uint ulMappedStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, [In, NET::Out] ref uint pulSerializedDataSize, [NET::Out] IntPtr ppbSerializedData);
+        public virtual extern void SaveResults([In] uint ulMappedStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, [In, Out] ref uint pulSerializedDataSize, [Out] IntPtr ppbSerializedData);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
-        public virtual extern void SaveResultsForNodes([In] uint ulMappedStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, [In, MarshalAs(UnmanagedType.Interface)] IContextNodes pContextNodes, [In, NET::Out] ref uint pulSerializedDataSize, [NET::Out] IntPtr ppbSerializedData);
+        public virtual extern void SaveResultsForNodes([In] uint ulMappedStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, [In, MarshalAs(UnmanagedType.Interface)] IContextNodes pContextNodes, [In, Out] ref uint pulSerializedDataSize, [Out] IntPtr ppbSerializedData);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
-        public virtual extern void SaveResultsForStrokes([In] uint ulMappedStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, [In] uint ulStrokeIdCount, [In] ref int plStrokeIds, [In, NET::Out] ref uint pulSerializedDataSize, [NET::Out] IntPtr ppbSerializedData);
+        public virtual extern void SaveResultsForStrokes([In] uint ulMappedStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, [In] uint ulStrokeIdCount, [In] ref int plStrokeIds, [In, Out] ref uint pulSerializedDataSize, [Out] IntPtr ppbSerializedData);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
         public virtual extern void GetNodesFromTextRange([In, Out] ref int plStart, [In, Out] ref int plLength, [MarshalAs(UnmanagedType.Interface)] out IContextNodes ppContextNodes, [In, MarshalAs(UnmanagedType.Interface)] IContextNodes pNodesToSearch = null);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
         public virtual extern void GetTextRangeFromNodes(out int plStart, out int plLength, [In, MarshalAs(UnmanagedType.Interface)] IContextNodes pNodesToSearch);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
-        public virtual extern void Search([In, MarshalAs(UnmanagedType.BStr)] string bstrPhraseToMatch, [In, NET::Out] ref uint pulSearchResultCount, [NET::Out] IntPtr ppulStrokeCountPerResult, [In, NET::Out] ref uint pulStrokeIdsCount, [NET::Out] IntPtr ppulStrokeIds);
+        public virtual extern void Search([In, MarshalAs(UnmanagedType.BStr)] string bstrPhraseToMatch, [In, Out] ref uint pulSearchResultCount, [Out] IntPtr ppulStrokeCountPerResult, [In, Out] ref uint pulStrokeIdsCount, [Out] IntPtr ppulStrokeIds);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
-        public virtual extern void SearchWithLanguageId([In, MarshalAs(UnmanagedType.BStr)] string bstrPhraseToMatch, [In] int lSearchStringLanguageId, [In, NET::Out] ref uint pulSearchResultCount, [NET::Out] IntPtr ppulStrokeCountPerResult, [In, NET::Out] ref uint pulStrokeIdsCount, [NET::Out] IntPtr ppulStrokeIds);
+        public virtual extern void SearchWithLanguageId([In, MarshalAs(UnmanagedType.BStr)] string bstrPhraseToMatch, [In] int lSearchStringLanguageId, [In, Out] ref uint pulSearchResultCount, [Out] IntPtr ppulStrokeCountPerResult, [In, Out] ref uint pulStrokeIdsCount, [Out] IntPtr ppulStrokeIds);
         /// <summary>
         /// The events of both source interfaces. The runtime wires each add and remove to the
         /// provider that the event interface's ComEventInterface names.
@@ -289,19 +288,19 @@ namespace COMINKANALYSISLib
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
         void LoadResults([In] uint ulDataSize, [In] ref byte pbSerializedData, [In] uint ulStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, out bool pfRetVal);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
-        void SaveResults([In] uint ulMappedStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, [In, NET::Out] ref uint pulSerializedDataSize, [NET::Out] IntPtr ppbSerializedData);
+        void SaveResults([In] uint ulMappedStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, [In, Out] ref uint pulSerializedDataSize, [Out] IntPtr ppbSerializedData);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
-        void SaveResultsForNodes([In] uint ulMappedStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, [In, MarshalAs(UnmanagedType.Interface)] IContextNodes pContextNodes, [In, NET::Out] ref uint pulSerializedDataSize, [NET::Out] IntPtr ppbSerializedData);
+        void SaveResultsForNodes([In] uint ulMappedStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, [In, MarshalAs(UnmanagedType.Interface)] IContextNodes pContextNodes, [In, Out] ref uint pulSerializedDataSize, [Out] IntPtr ppbSerializedData);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
-        void SaveResultsForStrokes([In] uint ulMappedStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, [In] uint ulStrokeIdCount, [In] ref int plStrokeIds, [In, NET::Out] ref uint pulSerializedDataSize, [NET::Out] IntPtr ppbSerializedData);
+        void SaveResultsForStrokes([In] uint ulMappedStrokeIdsCount, [In] ref int plOriginalStrokeIds, [In] ref int plModifiedStrokeIds, [In] uint ulStrokeIdCount, [In] ref int plStrokeIds, [In, Out] ref uint pulSerializedDataSize, [Out] IntPtr ppbSerializedData);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
         void GetNodesFromTextRange([In, Out] ref int plStart, [In, Out] ref int plLength, [MarshalAs(UnmanagedType.Interface)] out IContextNodes ppContextNodes, [In, MarshalAs(UnmanagedType.Interface)] IContextNodes pNodesToSearch = null);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
         void GetTextRangeFromNodes(out int plStart, out int plLength, [In, MarshalAs(UnmanagedType.Interface)] IContextNodes pNodesToSearch);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
-        void Search([In, MarshalAs(UnmanagedType.BStr)] string bstrPhraseToMatch, [In, NET::Out] ref uint pulSearchResultCount, [NET::Out] IntPtr ppulStrokeCountPerResult, [In, NET::Out] ref uint pulStrokeIdsCount, [NET::Out] IntPtr ppulStrokeIds);
+        void Search([In, MarshalAs(UnmanagedType.BStr)] string bstrPhraseToMatch, [In, Out] ref uint pulSearchResultCount, [Out] IntPtr ppulStrokeCountPerResult, [In, Out] ref uint pulStrokeIdsCount, [Out] IntPtr ppulStrokeIds);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
-        void SearchWithLanguageId([In, MarshalAs(UnmanagedType.BStr)] string bstrPhraseToMatch, [In] int lSearchStringLanguageId, [In, NET::Out] ref uint pulSearchResultCount, [NET::Out] IntPtr ppulStrokeCountPerResult, [In, NET::Out] ref uint pulStrokeIdsCount, [NET::Out] IntPtr ppulStrokeIds);
+        void SearchWithLanguageId([In, MarshalAs(UnmanagedType.BStr)] string bstrPhraseToMatch, [In] int lSearchStringLanguageId, [In, Out] ref uint pulSearchResultCount, [Out] IntPtr ppulStrokeCountPerResult, [In, Out] ref uint pulStrokeIdsCount, [Out] IntPtr ppulStrokeIds);
     }
 
     /// <summary>

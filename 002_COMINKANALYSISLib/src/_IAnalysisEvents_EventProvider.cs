@@ -23,7 +23,7 @@ namespace COMINKANALYSISLib
 			// The Guid of _IAnalysisEvents, the outgoing interface asked for.
 			Guid g = new Guid(new Byte[] {0xD3, 0xF9, 0xCC, 0x67, 0x75, 0xFE, 0x8D, 0x33, 0xBB, 0x4B, 0xFD, 0x0F, 0xF1, 0x8C, 0x82, 0x58});
 			m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
-			m_ConnectionPoint = (IConnectionPoint) pCP;
+			m_ConnectionPoint = pCP;
 			m_aEventSinkHelpers = new ArrayList();
 		}
 

@@ -33,7 +33,7 @@ namespace COMINKANALYSISLib
 			// Identifies the outgoing event interface that the container is asked for.
 			Guid g = new Guid(new Byte[] {0x99, 0x95, 0x04, 0x70, 0x75, 0x2E, 0xEC, 0x3F, 0xA5, 0x97, 0xC8, 0x19, 0x11, 0x05, 0xF4, 0xFB});
 			m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
-			m_ConnectionPoint = (IConnectionPoint) pCP;
+			m_ConnectionPoint = pCP;
 			m_aEventSinkHelpers = new ArrayList();
 		}
 
