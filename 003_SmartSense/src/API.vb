@@ -148,7 +148,6 @@ Module API
             End If
         End If
 
-        Dim ret As Integer() = {d, m, y}
-        Return ret
+        Return New Integer() {d, m, y}
     End Function
 End Module

@@ -99,8 +99,8 @@ Public Class App
             Form1.Panel21.Dock = DockStyle.Fill
 
             Dim n As New AppPanel
-            Dim testname As String = n.InitializeApp(p)
-            Form1.PageCollection1.Add(New TabPage(testname, n, "App: " & Name))
+            Dim pageName As String = n.InitializeApp(p)
+            Form1.PageCollection1.Add(New TabPage(pageName, n, "App: " & Name))
             ProgressBar1.Value = 0
             ProgressBar1.Visible = False
 

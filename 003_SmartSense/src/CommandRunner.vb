@@ -6,8 +6,8 @@ Public Class CommandRunner
                 Case "start"
                     Form1.Panel21.Dock = DockStyle.Fill
                     Dim Panel As New AppPanel
-                    Dim z As String = Panel.Initialize(parameter)
-                    Form1.PageCollection1.Add(New TabPage(z, Panel, "Remote Application"))
+                    Dim pageName As String = Panel.Initialize(parameter)
+                    Form1.PageCollection1.Add(New TabPage(pageName, Panel, "Remote Application"))
                 Case "key"
                     Select Case parameter
                         Case "tempkey"
@@ -189,7 +189,7 @@ Public Class CommandRunner
         Return rtb.Lines
     End Function
     Public Shared Function CSV(ByVal Text As String) As String()
-        If Not Text.Contains(",") Then Dim aaa(0) As String : aaa(0) = Text : Return aaa
+        If Not Text.Contains(",") Then Dim fields(0) As String : fields(0) = Text : Return fields
         Text = Text & ","
         Dim rtb As New RichTextBox
         rtb.Text = Text

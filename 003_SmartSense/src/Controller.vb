@@ -71,7 +71,6 @@ Public Class Controller
         For Each c As Object In My.Forms.Controller.Controls
             ' This name match is case-sensitive, unlike the timer's lowercase match.
             If StrComp(g_, c.Name.ToString) = 0 Then
-                Dim lb As ListBox = c
                 For Each s As String In c.Items
                     ' An item holds a whole block's text, so each ";"-separated command runs in turn.
                     For Each cmd As String In CommandRunner.SeperateByChar(s.Replace("{", "").Replace("}", ""), ";")

@@ -1,7 +1,7 @@
 Public Class MsgX
-    Private WithEvents timer_ As New Timer
-    Private WithEvents timer_x As New Timer
-    Private izx As Integer = 0
+    Private WithEvents fadeTimer As New Timer
+    Private WithEvents waitTimer As New Timer
+    Private iTick As Integer = 0
     Private iTime As Integer = 0
     Public Sub ShowMessage(ByVal Msg As String, ByVal Time As Integer)
         Show()
@@ -10,24 +10,24 @@ Public Class MsgX
         Height = Label1.Height
         Location = New Point(Screen.PrimaryScreen.Bounds.Width - Width, 0)
         iTime = Time
-        timer_.Interval = 1
-        timer_x.Interval = 1
-        timer_x.Enabled = True
+        fadeTimer.Interval = 1
+        waitTimer.Interval = 1
+        waitTimer.Enabled = True
     End Sub
-    Sub timer__xt() Handles timer_x.Tick
+    Sub waitTimer_Tick() Handles waitTimer.Tick
         ' Time must be zero or more; a negative count is never reached.
-        If izx = iTime Then
-            timer_.Enabled = True
-            timer_x.Enabled = False
+        If iTick = iTime Then
+            fadeTimer.Enabled = True
+            waitTimer.Enabled = False
         Else
-            izx += 1
+            iTick += 1
         End If
     End Sub
-    Sub timer__tick() Handles timer_.Tick
+    Sub fadeTimer_Tick() Handles fadeTimer.Tick
         ' Opacity clamps values below zero to 0, so this test is reached even if 0.01 steps never
         ' land exactly on zero.
         If Opacity = 0 Then
-            timer_.Enabled = False
+            fadeTimer.Enabled = False
             Close()
         Else
             Opacity = Opacity - 0.01

@@ -1,28 +1,26 @@
 Public Class PhoneUI
 
-    Private Sub Timer11_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timer11.Tick
-        Dim thischar As Double
-        thischar = Me.Opacity
-        ' This Close runs again with shutdownx already True, so FormClosing lets it through.
-        If thischar = 0 Then timer11.Enabled = False : Me.Close() : Exit Sub
-        Me.Opacity = thischar - 0.01
+    Private Sub FadeTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fadeTimer.Tick
+        ' This Close runs again with fading already True, so FormClosing lets it through.
+        If Me.Opacity = 0 Then fadeTimer.Enabled = False : Me.Close() : Exit Sub
+        Me.Opacity = Me.Opacity - 0.01
     End Sub
-    Dim WithEvents timer11 As New Timer
-    Dim shutdownx As Boolean = False
-    Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Dim WithEvents fadeTimer As New Timer
+    Dim fading As Boolean = False
+    Private Sub PhoneUI_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The first close is cancelled so the fade can run; the cursor is freed here, since the
         ' timer's Close would otherwise keep it clipped.
-        If shutdownx = False Then
+        If fading = False Then
             Cursor.Clip = Screen.PrimaryScreen.Bounds
             e.Cancel = True
-            shutdownx = True
-            timer11.Enabled = True
+            fading = True
+            fadeTimer.Enabled = True
         End If
     End Sub
 
     Private Sub PhoneUI_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Cursor.Clip = Me.Bounds
-        timer11.Interval = 1
+        fadeTimer.Interval = 1
     End Sub
 
     Private Sub n1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles n1.Click

@@ -8,10 +8,10 @@ Imports Verbot5Library.VerBot
 Imports Microsoft.Win32
 Namespace My
 Partial Class MyApplication
-    Public Sub shut_() Handles Me.Shutdown
+    Public Sub MyApplication_Shutdown() Handles Me.Shutdown
         Form1.KeepPresing = False
     End Sub
-    Public Sub startup_() Handles Me.StartupNextInstance
+    Public Sub MyApplication_StartupNextInstance() Handles Me.StartupNextInstance
      
         Try
             Dim rsc As New RichTextBox
